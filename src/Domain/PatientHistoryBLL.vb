@@ -1,0 +1,6 @@
+Namespace Cylaza.Sysatro.CAS.Domain
+
+    Public Class PatientHistoryBLL
+    End Class
+
+End Namespace
