@@ -43,6 +43,16 @@ Public Class DoctorsListPageTests
     End Function
 
     ''' <summary>
+    ''' Searches with the fields, then raises the event of eventTarget on the result
+    ''' </summary>
+    Private Shared Function SearchThen(ByVal eventTarget As String, ByVal fields As Dictionary(Of String, String),
+                                       Optional ByVal partialFor As String = Nothing) As HttpResponseMessage
+        Dim found As String = Search(fields)
+        fields("__EVENTTARGET") = eventTarget
+        Return PostBack(found, fields, partialFor)
+    End Function
+
+    ''' <summary>
     ''' The department list's own postback, as a browser makes it when the department changes
     ''' </summary>
     Private Shared Function ChangeDepartment(ByVal department As String) As String
@@ -116,10 +126,8 @@ Public Class DoctorsListPageTests
 
     <Fact>
     Public Sub Clear_EmptiesGridAndResetsFields()
-        Dim fields As New Dictionary(Of String, String) From {{"txtDocName", "ANIL"}}
-        Dim found As String = Search(fields)
-        fields("__EVENTTARGET") = "btnClear"
-        Dim delta As String = PostBack(found, fields, "btnClear").Content.ReadAsStringAsync().Result
+        Dim delta As String = SearchThen("btnClear", New Dictionary(Of String, String) From {{"txtDocName", "ANIL"}},
+                                         "btnClear").Content.ReadAsStringAsync().Result
         Assert.Empty(Doctors(delta))
         Assert.Contains("id=""txtDocName"" type=""text"" pasteable="""" class=""input_single"" placeholder=""Doctor Name"" value=""""", delta)
         Assert.Contains("$('#SearchListGridDiv').hide();$('#divdemmy').hide();", delta)
@@ -127,10 +135,8 @@ Public Class DoctorsListPageTests
 
     <Fact>
     Public Sub Close_HidesResultsAndResetsFields()
-        Dim fields As New Dictionary(Of String, String) From {{"txtDocName", "ANIL"}, {"cmbDepartment", "MED"}}
-        Dim found As String = Search(fields)
-        fields("__EVENTTARGET") = "btnExit"
-        Dim html As String = PostBack(found, fields).Content.ReadAsStringAsync().Result
+        Dim html As String = SearchThen("btnExit", New Dictionary(Of String, String) From {
+            {"txtDocName", "ANIL"}, {"cmbDepartment", "MED"}}).Content.ReadAsStringAsync().Result
         Assert.Empty(Doctors(html))
         Assert.Contains("value=""""", Regex.Match(html, "<input name=""txtDocName""[^>]*>").Value)
         Assert.Equal("--Select--", Regex.Match(html, "<option selected=""selected""[^>]*>([^<]*)").Groups(1).Value)
@@ -139,10 +145,8 @@ Public Class DoctorsListPageTests
 
     <Fact>
     Public Sub ExportToExcel_GivesAllRowsAsAttachment()
-        Dim fields As New Dictionary(Of String, String) From {{"txtDocName", "A"}, {"hidHeight", "4"}}
-        Dim found As String = Search(fields)
-        fields("__EVENTTARGET") = "btnExportExcel"
-        Dim response As HttpResponseMessage = PostBack(found, fields)
+        Dim response As HttpResponseMessage = SearchThen("btnExportExcel", New Dictionary(Of String, String) From {
+            {"txtDocName", "A"}, {"hidHeight", "4"}})
         Assert.Equal("attachment", response.Content.Headers.ContentDisposition.DispositionType)
         Assert.Equal("DoctorSearchResult.xls", response.Content.Headers.ContentDisposition.FileName)
         Assert.Equal("application/vnd.ms-excel", response.Content.Headers.ContentType.MediaType)
