@@ -192,9 +192,13 @@ Partial Class FrontDesk_DoctorsList
             grdDoctorsSearch.RenderControl(hw)
             Response.Output.Write(sw.ToString())
             Response.Flush()
-            Response.[End]()
+            Response.SuppressContent = True
+            HttpContext.Current.ApplicationInstance.CompleteRequest()
         Catch ex As Exception
+            Response.ClearHeaders()
+            Response.Clear()
             _grenscript.AddToLogFile("Method : " & System.Reflection.MethodInfo.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
+            _grenscript.RunScript(Me, "ShowError('Warning','Failed to export doctors');", False)
         End Try
     End Sub
 

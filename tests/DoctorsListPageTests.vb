@@ -150,7 +150,6 @@ Public Class DoctorsListPageTests
         Assert.Equal("attachment", response.Content.Headers.ContentDisposition.DispositionType)
         Assert.Equal("DoctorSearchResult.xls", response.Content.Headers.ContentDisposition.FileName)
         Assert.Equal("application/vnd.ms-excel", response.Content.Headers.ContentType.MediaType)
-        ' the grid comes first; Mono at times renders the page after it (see README), so only the grid is counted
         Dim grid As String = Regex.Match(response.Content.ReadAsStringAsync().Result, "^\s*<div>\s*<table.*?</table>", RegexOptions.Singleline).Value
         Assert.Equal(14, Doctors(grid).Length)
     End Sub
