@@ -6,14 +6,14 @@ Imports System.Web.UI
 
 Partial Class FrontDesk_DoctorsList
     Inherits System.Web.UI.Page
-    Private _grenscript As New GenFunction
+    Private _genFunction As New GenFunction
     ''' <summary>
     ''' Submit button click event for serching doctor
     ''' </summary>
     Protected Sub btnDoctorSearch_ServerClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDoctorSearch.Click
         If cmbSpeciality.Value.Trim.Length = 0 And txtDocName.Value.Trim.Length = 0 And cmbDepartment.SelectedValue.Trim.Length = 0 Then
-            _grenscript.RunScript(Me, "ShowError('Warning','Please enter atleast one criteria');", False)
-            _grenscript.RunScript(Me, "  $('#SearchListGridDiv').hide();$('#divdemmy').hide();", False)
+            _genFunction.RunScript(Me, "ShowError('Warning','Please enter atleast one criteria');", False)
+            _genFunction.RunScript(Me, "  $('#SearchListGridDiv').hide();$('#divdemmy').hide();", False)
             txtDocName.Focus()
         Else
             Me.grdDoctorsSearch.PageIndex = 0
@@ -25,7 +25,7 @@ Partial Class FrontDesk_DoctorsList
     ''' Close button clicking
     ''' </summary>
     Protected Sub btnexit_ServerClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExit.ServerClick
-        _grenscript.RunScript(Me, "$('#SearchListGridDiv').hide();", True)
+        _genFunction.RunScript(Me, "$('#SearchListGridDiv').hide();", True)
         Me.grdDoctorsSearch.DataSource = Nothing
         Me.grdDoctorsSearch.DataBind()
         Me.txtDocName.Value = ""
@@ -76,9 +76,9 @@ Partial Class FrontDesk_DoctorsList
                 Me.grdDoctorsSearch.DataBind()
                 grdDocSearchDummy.DataSource = Nothing
                 grdDocSearchDummy.DataBind()
-                _grenscript.RunScript(Me, "$('#PatientSearch').show();$('#divdemmy').hide();", True)
-                _grenscript.RunScript(Me, "$('#SearchListGridDiv').hide();", True)
-                _grenscript.RunScript(Me, "ShowError('Warning','No doctors found in given criteria');", False)
+                _genFunction.RunScript(Me, "$('#PatientSearch').show();$('#divdemmy').hide();", True)
+                _genFunction.RunScript(Me, "$('#SearchListGridDiv').hide();", True)
+                _genFunction.RunScript(Me, "ShowError('Warning','No doctors found in given criteria');", False)
                 Exit Sub
             End If
             If dt.Rows.Count = 0 Then
@@ -86,9 +86,9 @@ Partial Class FrontDesk_DoctorsList
                 Me.grdDoctorsSearch.DataBind()
                 grdDocSearchDummy.DataSource = Nothing
                 grdDocSearchDummy.DataBind()
-                _grenscript.RunScript(Me, "$('#PatientSearch').show();$('#divdemmy').hide();", True)
-                _grenscript.RunScript(Me, "$('#SearchListGridDiv').hide();", True)
-                _grenscript.RunScript(Me, "ShowError('Warning','No doctors found in given criteria');", False)
+                _genFunction.RunScript(Me, "$('#PatientSearch').show();$('#divdemmy').hide();", True)
+                _genFunction.RunScript(Me, "$('#SearchListGridDiv').hide();", True)
+                _genFunction.RunScript(Me, "ShowError('Warning','No doctors found in given criteria');", False)
             Else
                 Dim nNoOfRows As Integer = CInt(Val(Me.hidHeight.Value))
                 If (nNoOfRows > 1) Then
@@ -99,7 +99,7 @@ Partial Class FrontDesk_DoctorsList
 
                 grdDocSearchDummy.DataSource = dt
                 grdDocSearchDummy.DataBind()
-                _grenscript.RunScript(Me, "$('#SearchListGridDiv').show();$('#divdemmy').show();", True)
+                _genFunction.RunScript(Me, "$('#SearchListGridDiv').show();$('#divdemmy').show();", True)
             End If
         Catch ex As Exception
             dt.Dispose()
@@ -112,7 +112,7 @@ Partial Class FrontDesk_DoctorsList
     ''' Clearing search form
     ''' </summary>
     Protected Sub btnClear_ServerClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClear.ServerClick
-        _grenscript.RunScript(Me, "$('#SearchListGridDiv').hide();$('#divdemmy').hide();", True)
+        _genFunction.RunScript(Me, "$('#SearchListGridDiv').hide();$('#divdemmy').hide();", True)
         Me.grdDocSearchDummy.DataSource = Nothing
         Me.grdDocSearchDummy.DataBind()
 
@@ -122,7 +122,7 @@ Partial Class FrontDesk_DoctorsList
         Me.cmbDepartment.SelectedIndex = 0
         Me.cmbSpeciality.SelectedIndex = 0
         Me.txtDocName.Focus()
-        _grenscript.RunScript(Me, " $('#DivPatInfo').fadeOut(1000);", False)
+        _genFunction.RunScript(Me, " $('#DivPatInfo').fadeOut(1000);", False)
     End Sub
 
     ''' <summary>
@@ -197,8 +197,8 @@ Partial Class FrontDesk_DoctorsList
         Catch ex As Exception
             Response.ClearHeaders()
             Response.Clear()
-            _grenscript.AddToLogFile("Method : " & System.Reflection.MethodInfo.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
-            _grenscript.RunScript(Me, "ShowError('Warning','Failed to export doctors');", False)
+            _genFunction.AddToLogFile("Method : " & System.Reflection.MethodInfo.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
+            _genFunction.RunScript(Me, "ShowError('Warning','Failed to export doctors');", False)
         End Try
     End Sub
 
@@ -239,7 +239,7 @@ Partial Class FrontDesk_DoctorsList
 
             cmbSpeciality.Items.Insert(0, Item)
         Catch ex As Exception
-            _grenscript.AddToLogFile("Method : " & System.Reflection.MethodInfo.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
+            _genFunction.AddToLogFile("Method : " & System.Reflection.MethodInfo.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
 
     End Sub
